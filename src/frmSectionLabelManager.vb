@@ -95,6 +95,61 @@ Friend Class frmSectionLabelManager
         DrawSymb()
     End Sub
 
+    ' Shows the values of currSect in the model's units and draws its outline into PictureBox1. The
+    ' host gives the data through a bar-section label that is not stored. Where currSect is empty
+    ' or not found, the value boxes are emptied.
+    Private Sub DrawSymb()
+        rls = robapp.Project.Structure.Labels
+        rl = rls.Create(IRobotLabelType.I_LT_BAR_SECTION, currSect)
+        Dim found As Boolean = currSect <> "" AndAlso rl.Data.LoadFromDBase(currSect)
+        Dim i As Integer
+        For i = 0 To SectParameters.sectMax - 1
+            If found Then
+                setVal(Ctrl(i, 0), Ctrl(i, 1), rl.Data.GetValue(vType(i)), coeff(i), unit(i))
+            Else
+                Ctrl(i, 0).Text = ""
+            End If
+        Next i
+
+        imgRect.Left = 4
+        imgRect.Top = 4
+        imgRect.Right = PictureBox1.ClientSize.Width - 4
+        imgRect.Bottom = PictureBox1.ClientSize.Height - 4
+        Dim img As New Bitmap(PictureBox1.ClientSize.Width, PictureBox1.ClientSize.Height)
+        Using g As Graphics = Graphics.FromImage(img)
+            g.Clear(PictureBox1.BackColor)
+            If found Then g.DrawPolygon(Pens.Black, outline(rl.Data))
+        End Using
+        Dim old As Image = PictureBox1.Image
+        PictureBox1.Image = img
+        If old IsNot Nothing Then old.Dispose()
+    End Sub
+
+    ' The section's outline, centred in imgRect and scaled to fit it: an I shape from H, BF, TF and
+    ' TW, or a plain H x BF rectangle where TF or TW is 0.
+    Private Function outline(ByVal data As RobotBarSectionData) As PointF()
+        Dim h As Double = data.GetValue(IRobotBarSectionDataValue.I_BSDV_D) / 2
+        Dim b As Double = data.GetValue(IRobotBarSectionDataValue.I_BSDV_BF) / 2
+        Dim tf As Double = data.GetValue(IRobotBarSectionDataValue.I_BSDV_TF)
+        Dim tw As Double = data.GetValue(IRobotBarSectionDataValue.I_BSDV_TW) / 2
+        ' Corners as (x, y) from the centre, y downwards, clockwise from the top left.
+        Dim corners(,) As Double
+        If tf > 0 And tw > 0 Then
+            corners = {{-b, -h}, {b, -h}, {b, tf - h}, {tw, tf - h}, {tw, h - tf}, {b, h - tf},
+                       {b, h}, {-b, h}, {-b, h - tf}, {-tw, h - tf}, {-tw, tf - h}, {-b, tf - h}}
+        Else
+            corners = {{-b, -h}, {b, -h}, {b, h}, {-b, h}}
+        End If
+        Dim scale As Double = Math.Min((imgRect.Right - imgRect.Left) / (2 * b), (imgRect.Bottom - imgRect.Top) / (2 * h))
+        Dim points(corners.GetLength(0) - 1) As PointF
+        Dim i As Integer
+        For i = 0 To points.Length - 1
+            points(i) = New PointF((imgRect.Left + imgRect.Right) / 2 + corners(i, 0) * scale,
+                                   (imgRect.Top + imgRect.Bottom) / 2 + corners(i, 1) * scale)
+        Next i
+        Return points
+    End Function
+
     Private Function familyFind(ByRef fam As String) As Integer
 
 
