@@ -441,7 +441,7 @@ L0:
         'For RM, it's form of 14.01.1234 (version, patch, compil)
         'For High Rise, it's form of 2010.5.4,
         'or just 2010.0 (the last is same)
-        i = InStr(InStr(s, m) + 1, s, m)
+        i = InStr(s, m)
         j = InStr(i + 1, s, m)
         If (j > 0) Then
             ProductverNo = Microsoft.VisualBasic.Left(s, i - 1)
