@@ -41,7 +41,7 @@ Friend Class clRTimer
 		m_form = Nothing
 	End Sub
 
-    Private Sub Class_Initialize_Renamed()
+    Private Sub Class_Initialize()
         m_form = New frmTimer
 
         m_form.Visible = False
@@ -52,7 +52,7 @@ Friend Class clRTimer
     End Sub
     Public Sub New()
         MyBase.New()
-        Class_Initialize_Renamed()
+        Class_Initialize()
     End Sub
 
 #End Region

@@ -8,14 +8,14 @@ Partial Class frmSectionLabelManager
 		MyBase.New()
 		'This call is required by the Windows Form Designer.
 		InitializeComponent()
-		Form_Initialize_Renamed()
+		Form_Initialize()
 	End Sub
 	'Form overrides dispose to clean up the component list.
 	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
 		Static Form_Dispose_Called As Boolean
 		If Disposing Then
 			If Not Form_Dispose_Called Then
-				Form_Terminate_Renamed()
+				Form_Terminate()
 				Form_Dispose_Called = True
 			End If
 			If Not components Is Nothing Then

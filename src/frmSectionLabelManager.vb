@@ -168,13 +168,10 @@ Friend Class frmSectionLabelManager
     End Function
 
     Private Sub setAlias(ByRef base As String)
-        Dim Alias_Renamed As String
-
         ' If the registry read fails, currAliasColumn stays empty.
         currAliasColumn = ""
         On Error GoTo L0
-        Alias_Renamed = GetString(&H80000001, "\Software\Tordelix\robot\ProfAliases\", base)
-        currAliasColumn = Alias_Renamed
+        currAliasColumn = GetString(&H80000001, "\Software\Tordelix\robot\ProfAliases\", base)
 L0:
         On Error Resume Next
 
@@ -294,7 +291,7 @@ L0:
         Next i_sect
 
     End Sub
-    Private Sub deleteSect(Optional ByRef all_Renamed As Boolean = False)
+    Private Sub deleteSect(Optional ByRef all As Boolean = False)
 
         Dim i_sect As Short
         Dim sect_name As String
@@ -303,7 +300,7 @@ L0:
         ' Walk from the end so that RemoveAt does not shift the indexes of rows not yet visited.
         ' Labels still used in the model are skipped and stay in the list.
         For i_sect = ListBox2.Items.Count - 1 To 0 Step -1
-            If all_Renamed Or ListBox2.GetSelected(i_sect) Then
+            If all Or ListBox2.GetSelected(i_sect) Then
                 sect_name = ListBox2.Items(i_sect).ToString
                 If Not labels.IsUsed(IRobotLabelType.I_LT_BAR_SECTION, sect_name) Then
                     ListBox2.Items.RemoveAt(i_sect)
@@ -322,35 +319,35 @@ L0:
             fillSelectedSect()
         End If
     End Sub
-    Private Sub copySect(Optional ByRef all_Renamed As Boolean = False)
+    Private Sub copySect(Optional ByRef all As Boolean = False)
         Dim i_sect As Short
         Dim sect_name As String
         Dim rl As RobotLabel
         Dim labels As RobotLabelServer
-        Dim last_Renamed As Short
+        Dim existing As Short
 
 
         Dim firstn As String = ""
         labels = robapp.Project.Structure.Labels
-        last_Renamed = 0
+        existing = 0
         ' The first pass only counts the chosen sizes that already exist as labels. The user is
         ' asked once: with one duplicate its quoted name fills "%s", with more the count fills it.
         ' Answering No adds nothing.
         For i_sect = ListBox1.Items.Count - 1 To 0 Step -1
-            If all_Renamed Or ListBox1.GetSelected(i_sect) Then
+            If all Or ListBox1.GetSelected(i_sect) Then
                 sect_name = ListBox1.Items(i_sect).ToString
 
                 If sectColl.Find(sect_name, 1) <> -1 Then
-                    last_Renamed = last_Renamed + 1
+                    existing = existing + 1
                     firstn = sect_name
                 End If
             End If
         Next i_sect
-        If (last_Renamed > 0) Then
-            If (last_Renamed = 1) Then
+        If (existing > 0) Then
+            If (existing = 1) Then
                 sect_name = firstn
             Else
-                sect_name = Str(last_Renamed)
+                sect_name = Str(existing)
             End If
             sect_name = My.Resources.Strings.QExists.Replace("%s", """" + sect_name + """")
             If (MessageBox.Show(sect_name, Text, MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes) Then
@@ -360,7 +357,7 @@ L0:
 
 
         For i_sect = ListBox1.Items.Count - 1 To 0 Step -1
-            If all_Renamed Or ListBox1.GetSelected(i_sect) Then
+            If all Or ListBox1.GetSelected(i_sect) Then
                 sect_name = ListBox1.Items(i_sect).ToString
                 ' Existing labels are never created again, even after the user agrees. Only
                 ' missing names are created and stored.
@@ -759,7 +756,7 @@ L0:
 
     End Sub
 
-    Private Sub Form_Initialize_Renamed() 'UPGRADE_NOTE: Form_Initialize was upgraded to Form_Initialize_Renamed.
+    Private Sub Form_Initialize()
 
         Main.firstOnTimer = True
 
@@ -768,7 +765,7 @@ L0:
     End Sub
 
 
-	Private Sub Form_Terminate_Renamed() 'UPGRADE_NOTE: Form_Terminate was upgraded to Form_Terminate_Renamed.
+	Private Sub Form_Terminate()
         robapp.Window.Activate()
     End Sub
 

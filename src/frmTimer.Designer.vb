@@ -13,7 +13,7 @@ Partial Class frmTimer
 	Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
 		If Disposing Then
 			If Not m_isTerminated Then
-				Form_Terminate_Renamed()
+				Form_Terminate()
 				m_isTerminated = True
 			End If
 

@@ -10,7 +10,7 @@ Friend Class frmTimer
         m_Timer = Nothing
     End Sub
 
-    Private Sub Form_Terminate_Renamed()
+    Private Sub Form_Terminate()
         m_Timer = Nothing
     End Sub
 
@@ -26,8 +26,8 @@ Friend Class frmTimer
 
 #Region "Methods"
 
-    Public Sub SetCLRTimer(ByRef timer_Renamed As clRTimer)
-        m_Timer = timer_Renamed
+    Public Sub SetCLRTimer(ByRef timer As clRTimer)
+        m_Timer = timer
     End Sub
 
 #End Region
