@@ -176,12 +176,12 @@ L0:
         On Error Resume Next
 
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles catalogues.SelectedIndexChanged
+    Private Sub catalogues_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles catalogues.SelectedIndexChanged
         ' Selection changes are forwarded to the TextChanged handler, so both events reload the
         ' data the same way.
-        ComboBox1_TextChanged(catalogues, New System.EventArgs())
+        catalogues_TextChanged(catalogues, New System.EventArgs())
     End Sub
-    Private Sub ComboBox1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles catalogues.TextChanged
+    Private Sub catalogues_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles catalogues.TextChanged
         Dim iDatabase As Integer
 
         Dim robPrj As RobotProjectPreferences = robapp.Kernel.ProjectPreferences
@@ -226,10 +226,10 @@ L0:
             End If
         End If
     End Sub
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles families.SelectedIndexChanged
-        ComboBox2_TextChanged(families, New System.EventArgs())
+    Private Sub families_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles families.SelectedIndexChanged
+        families_TextChanged(families, New System.EventArgs())
     End Sub
-    Private Sub ComboBox2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles families.TextChanged
+    Private Sub families_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles families.TextChanged
         Dim tb_name As New String(CType("", Char()))
         ' Single quotes in the family name are doubled so the name stays inside the SQL string
         ' literal.
@@ -378,18 +378,18 @@ L0:
         End If
 
     End Sub
-    Private Sub CommandButton1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnAdd.Click
+    Private Sub btnAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnAdd.Click
         copySect()
     End Sub
-    Private Sub CommandButton2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnRemove.Click
+    Private Sub btnRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnRemove.Click
         deleteSect()
     End Sub
-    Private Sub CommandButton3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnAddAll.Click
+    Private Sub btnAddAll_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnAddAll.Click
         If (MessageBox.Show(My.Resources.Strings.QAddAll, Text, MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes) Then
             copySect(True)
         End If
     End Sub
-    Private Sub CommandButton4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnRemoveAll.Click
+    Private Sub btnRemoveAll_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnRemoveAll.Click
         If (MessageBox.Show(My.Resources.Strings.QDeleteAll, Text, MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes) Then
             deleteSect(True)
         End If
