@@ -66,7 +66,7 @@ Friend Class frmSectionLabelManager
                   ByRef val As Double,
                   ByRef c As Double,
                   ByRef u As String)
-        Dim v As Double = Nothing
+        Dim v As Double
         ' A coefficient that is zero or negative leaves the value undivided. For example, 0.25
         ' with c = 0.01 shows 25.
         If (c > 0.0#) Then
@@ -75,7 +75,7 @@ Friend Class frmSectionLabelManager
             v = val
         End If
         vE.Text = v.ToString
-        vU.Text = u.ToString
+        vU.Text = u
 
     End Sub
 
@@ -230,10 +230,10 @@ L0:
         families_TextChanged(families, New System.EventArgs())
     End Sub
     Private Sub families_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles families.TextChanged
-        Dim tb_name As New String(CType("", Char()))
+        Dim tb_name As String = ""
         ' Single quotes in the family name are doubled so the name stays inside the SQL string
         ' literal.
-        Dim sqlText As New String(CType("SELECT description FROM ProfileName WHERE shape == '" + families.Text.Replace("'", "''") + "'", Char()))
+        Dim sqlText As String = "SELECT description FROM ProfileName WHERE shape == '" + families.Text.Replace("'", "''") + "'"
         If (DB.Query(sqlText, tb_name)) Then
             rstf = DB.TableDataByName(tb_name)
             Dim st As String
@@ -660,15 +660,11 @@ L0:
             Dim ProductCompilNo As Integer
             setVerNo(ProductverNo, ProductPatchNo, ProductCompilNo)
 
-            Dim sVer2 As String
-
-            sVer2 = ProductverNo
-
             SysPath = New syspathsLib.Sysn
             SysPath.REP.InitProductByEnum(syspathsLib.SYSNProductEnum.kEngineering)
 
             SysPath.REP.SetRegistryPath(SysPath.REP.CreateProductAppRegPath(ProductverNo, "RSA", ""))
-            SysPath.REP.InitProductVersion(ProductverNo, sVer2, ProductPatchNo, ProductCompilNo)
+            SysPath.REP.InitProductVersion(ProductverNo, ProductverNo, ProductPatchNo, ProductCompilNo)
             SysPath.REP.Init()
 
             Dim i_base As Short
@@ -682,7 +678,7 @@ L0:
                     fam = robPrj.SectionsActive.Get(i)
                     catalogues.Items.Add(fam)
                 Next i
-                catalogues.Text = robPrj.SectionsActive.Get((1))
+                catalogues.Text = robPrj.SectionsActive.Get(1)
             End If
 
             sectColl = robapp.Project.Structure.Labels.GetAvailableNames(IRobotLabelType.I_LT_BAR_SECTION)
