@@ -171,7 +171,7 @@ Friend Class frmSectionLabelManager
         ' If the registry read fails, currAliasColumn stays empty.
         currAliasColumn = ""
         On Error GoTo L0
-        currAliasColumn = GetString(&H80000001, "\Software\Tordelix\robot\ProfAliases\", base)
+        currAliasColumn = GetString(Microsoft.Win32.RegistryHive.CurrentUser, "\Software\Tordelix\robot\ProfAliases\", base)
 L0:
         On Error Resume Next
 
@@ -686,9 +686,9 @@ L0:
         End If
         initOK = True
 
-        Dim Lax As Short = Main.TheRobot.GetRobotPreferences().GetLanguage(RobotOM.IRobotLanguage.I_LANG_ENU)
+        Dim language As Short = Main.TheRobot.GetRobotPreferences().GetLanguage(RobotOM.IRobotLanguage.I_LANG_ENU)
         Dim sLCID As String
-        sLCID = Lax
+        sLCID = language
         sLCID = LTrim(sLCID)
         Dim se As String
         ' This pads the language number to at least three digits for the .chm file name, for
@@ -699,7 +699,7 @@ L0:
         helpFile = Main.TheRobot.PathTo(IRobotDirectory.I_RD_ROBOT_BATCH)
 
         '------------
-        se = SYS_GetLangAbbr(Lax)
+        se = SYS_GetLangAbbr(language)
         helpFile &= "WBH\\RSA\\"
 
         ' Help in the user's language is used only if its index.html exists; otherwise the ENU
